@@ -202,6 +202,7 @@ Partial Class MainForm
         Me.toolSystem.TabIndex = 1
         Me.toolSystem.TabStop = True
         Me.toolSystem.TextAlign = System.Windows.Forms.ToolBarTextAlign.Right
+        Me.toolSystem.Wrappable = False
         '
         'Tools
         '

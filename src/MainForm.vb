@@ -403,6 +403,8 @@ Public Class MainForm
                 FileGet(1, tmpOptions)
             Loop
             m_OptionsData = tmpOptions
+            myfrmOptions.mySetUpFormFromOptions()
+            Me.StartPosition = FormStartPosition.Manual
         Else
             MsgBox("Either this is the first time you have run Egg Timer Plus" & ControlChars.Lf & " or the Options File was deleted. Resetting to Default Options", MsgBoxStyle.Information)
 
