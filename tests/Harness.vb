@@ -55,12 +55,15 @@ Friend Module Harness
         myMainForm.Dispose()
         myfrmOptions.Dispose()
         Application.DoEvents()
-        Assert.Empty(Steps)
+        ' Steps and errors are cleared before any assertion, so a failure stays in its own test.
+        Dim unanswered = Steps.Count
+        Steps.Clear()
         If StepErrors.Count > 0 Then
             Dim first = StepErrors(0)
             StepErrors.Clear()
             Throw New Exception("A dialog step failed", first)
         End If
+        Assert.Equal(0, unanswered)
     End Sub
 
     ''' <summary>Queues an action for the next dialog of this class (MessageBoxForm for MsgBox) to open.</summary>

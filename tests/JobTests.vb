@@ -13,7 +13,7 @@ Public Class JobTests
         myMainForm.menuNewTimer.PerformClick()
     End Sub
 
-    Private Shared Function Presets() As String()
+    Friend Shared Function Presets() As String()
         Return myMainForm.cmboPresetList.Items.Cast(Of String)().ToArray()
     End Function
 

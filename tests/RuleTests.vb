@@ -47,7 +47,7 @@ Public Class RuleTests
         Assert.Equal("Please Enter a Non-Blank Preset Name.", Messages(0))
         Assert.StartsWith("Duplicate Preset Name Detected.", Messages(1))
         Assert.False(soundEnabled)
-        Assert.Equal({"Sample", "Tea"}, myMainForm.cmboPresetList.Items.Cast(Of String)())
+        Assert.Equal({"Sample", "Tea"}, JobTests.Presets())
         Dim saveChecked = True
         OnDialog("frmAddTimer", Sub(f)
                                     Dim d = CType(f, frmAddTimer)
