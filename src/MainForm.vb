@@ -18,6 +18,9 @@ Public Class MainForm
     Private Sub menuOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuOptions.Click
         myfrmOptions = New frmOptions
         myfrmOptions.ShowDialog()
+        ' Cancel and the close box leave edits in the controls, which Exit would save; the stored
+        ' options are put back.
+        myfrmOptions.mySetUpFormFromOptions()
     End Sub
 
     Private Sub menuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuExit.Click

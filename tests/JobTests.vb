@@ -158,6 +158,9 @@ Public Class JobTests
                                End Sub)
         myMainForm.menuOptions.PerformClick()
         Assert.Equal(before, m_OptionsData)
+        myMainForm.menuExit.PerformClick()
+        Start(restart:=True)
+        Assert.True(m_OptionsData.m_boolPopupNotify)
         Quit()
     End Sub
 
