@@ -160,13 +160,13 @@ Public Class MainForm
 
     ''' <summary>
     ''' Names match case-insensitively, and every preset with the selected name is dropped. The
-    ''' temporary array holds one slot fewer than the original.
+    ''' temporary array is cut to the presets that were kept.
     ''' </summary>
     Private Sub btnDeletePreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePreset.Click
         If MsgBox("Delete '" & cmboPresetList.Text & "' Preset?", MsgBoxStyle.YesNo, "Delete PReset") = MsgBoxResult.Yes Then
             Dim mytempLoop As Int16
             Dim iCounter As Int16 = 0
-            Dim aryTempTimerData(UBound(aryAllPresets) - 1) As myTimerData
+            Dim aryTempTimerData(UBound(aryAllPresets)) As myTimerData
             For mytempLoop = 0 To UBound(aryAllPresets)
                 If UCase(aryAllPresets(mytempLoop).strTimerName) <> UCase(Me.cmboPresetList.Text) Then
                     aryTempTimerData(iCounter).strTimerName = aryAllPresets(mytempLoop).strTimerName
@@ -175,6 +175,7 @@ Public Class MainForm
                     iCounter = CType(iCounter + 1, Int16)
                 End If
             Next
+            ReDim Preserve aryTempTimerData(iCounter - 1)
             ReDim aryAllPresets((UBound(aryTempTimerData)))
             aryAllPresets = aryTempTimerData
             mySaveTimer()
@@ -187,6 +188,7 @@ Public Class MainForm
 
     Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Dim mynewFont As Font
+        Dim myOldFont As Font = lblTimerDisplay.Font
         Dim myNewWidth As Single
         myNewWidth = CType(Me.Width, Single)
         ' The font scales with the window width. At 200 pixels it is 200/8.32 + 1.0, about 25
@@ -194,6 +196,8 @@ Public Class MainForm
         mynewFont = New Font("arial", CType((myNewWidth / 8.32), Single) + (0.005 * myNewWidth))
         lblTimerDisplay.Font = mynewFont
         lblStopWatch.Font = mynewFont
+        ' A label keeps its font when the new one equals it; the font left unused is freed.
+        If lblTimerDisplay.Font Is mynewFont Then myOldFont.Dispose() Else mynewFont.Dispose()
         TabControl1.Height = CType(Me.Height - 34, Integer)
         TabControl1.Width = CType(Me.Width, Integer)
         Me.pnlTimerButtons.Top = CType(Me.lblTimerDisplay.Height, Integer)

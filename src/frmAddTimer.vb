@@ -28,9 +28,9 @@ Public Class frmAddTimer
                 myAddToDropdown()
                 'Save the Preset
                 StartHere.myMainForm.mySaveTimer()
-                ' chkSound is enabled only for registered users with Save checked, so this copy
-                ' runs only in that case.
-                If Me.chkSound.Enabled = True Then
+                ' chkSound can be ticked only by registered users with Save checked; unticked, the
+                ' box holds placeholder text, not a sound file.
+                If Me.chkSound.Checked = True Then
                     myCurrentSelectedTime.strWavPath = Me.txtSoundName.Text
                 End If
             End If

@@ -135,6 +135,10 @@ Public Class JobTests
         Answer(DialogResult.Yes)
         myMainForm.btnDeletePreset.PerformClick()
         Assert.Equal({"Sample"}, Presets())
+        ' Delete stays enabled; the list's prompt text names no preset, so nothing goes.
+        Answer(DialogResult.Yes)
+        myMainForm.btnDeletePreset.PerformClick()
+        Assert.Equal({"Sample"}, Presets())
         Quit()
         Start(restart:=True)
         Assert.Equal({"Sample"}, Presets())

@@ -63,6 +63,20 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Sub DeleteDropsEveryPresetOfThatNameWhateverItsCase()
+        StartAgain()
+        aryAllPresets = {aryAllPresets(0), New myTimerData With {.strTimerName = "Tea", .TimerTime = 3000}, New myTimerData With {.strTimerName = "TEA", .TimerTime = 4000}}
+        myMainForm.mySaveTimer()
+        Quit()
+        Start(restart:=True)
+        myMainForm.cmboPresetList.SelectedItem = "Tea"
+        Answer(DialogResult.Yes)
+        myMainForm.btnDeletePreset.PerformClick()
+        Assert.Equal({"Sample"}, JobTests.Presets())
+        Quit()
+    End Sub
+
+    <Fact>
     Sub SoundIsTheTimersOwnElseTheOptionsDefaultElseDingWav()
         StartAgain()
         File.WriteAllBytes("own.wav", {})
