@@ -82,8 +82,8 @@ Public Class MainForm
 
         ' The timer and stopwatch toolbars sit just right of the tools toolbar, overlapping, and
         ' only one is visible at a time.
-        Me.toolTimer.Left = CType(Me.toolSystem.Width, Integer)
-        toolSW.Left = CType(Me.toolSystem.Width, Integer)
+        Me.toolTimer.Left = Me.toolSystem.Width
+        toolSW.Left = Me.toolSystem.Width
         myLoadOptions()
         If CBool(GlobalFunctions.myValidateCode()) = True Then
             m_ProgramIsRegistered = True
@@ -95,13 +95,13 @@ Public Class MainForm
         ReDim Preserve aryAllPresets(2)
 
         aryAllPresets(0).strTimerName = "Laundry"
-        aryAllPresets(0).TimerTime = CType("5000", Double)
+        aryAllPresets(0).TimerTime = 5000
 
         aryAllPresets(1).strTimerName = "Dinner"
-        aryAllPresets(1).TimerTime = CType("5000", Double)
+        aryAllPresets(1).TimerTime = 5000
 
         aryAllPresets(2).strTimerName = "Eggs"
-        aryAllPresets(2).TimerTime = CType("5000", Double)
+        aryAllPresets(2).TimerTime = 5000
 
     End Function
 
@@ -198,9 +198,9 @@ Public Class MainForm
         lblStopWatch.Font = mynewFont
         ' A label keeps its font when the new one equals it; the font left unused is freed.
         If lblTimerDisplay.Font Is mynewFont Then myOldFont.Dispose() Else mynewFont.Dispose()
-        TabControl1.Height = CType(Me.Height - 34, Integer)
-        TabControl1.Width = CType(Me.Width, Integer)
-        Me.pnlTimerButtons.Top = CType(Me.lblTimerDisplay.Height, Integer)
+        TabControl1.Height = Me.Height - 34
+        TabControl1.Width = Me.Width
+        Me.pnlTimerButtons.Top = Me.lblTimerDisplay.Height
         ' Centres the preset panel in the tab control, with 8 pixels taken off for the border.
         Me.pnlTimerButtons.Left = CType(Me.TabControl1.Width / 2 - Me.pnlTimerButtons.Width / 2 - 8, Integer)
     End Sub
@@ -214,7 +214,7 @@ Public Class MainForm
         ' reset this mark so the paused gap is not counted.
         myWhenTimerStarted = GetTickCount()
 
-        myCurrentDisplayTime = CType(myCurrentSelectedTime.TimerTime - myTimerElapsedTime, Double)
+        myCurrentDisplayTime = myCurrentSelectedTime.TimerTime - myTimerElapsedTime
 
 
         If myCurrentDisplayTime > 0 Then
@@ -235,7 +235,7 @@ Public Class MainForm
 
         myHrs = Fix(mySec / 3600)
         Minutes = Fix((mySec - (myHrs * 3600)) / 60)
-        mySec = CType(mySec - (myHrs * 3600) - (Minutes * 60), Single)
+        mySec = mySec - (myHrs * 3600) - (Minutes * 60)
         lblTimerDisplay.Text = Format(myHrs, "000") & ":" & Format(Minutes, "00") & ":" & Format(mySec, "00.0")
         Me.MyTitleBarUpdate()
 
@@ -252,7 +252,7 @@ Public Class MainForm
         toolTimer.Buttons(0).Enabled = False
         Me.myUpdateDisplay(0.0)
         myfrmAddTimer = New frmAddTimer
-        myfrmAddTimer.Location = New Point(CType(myMainForm.Location.X + 15, Integer), CType(myMainForm.Location.Y + 15, Integer))
+        myfrmAddTimer.Location = New Point(myMainForm.Location.X + 15, myMainForm.Location.Y + 15)
         myfrmAddTimer.ShowDialog()
     End Sub
 
@@ -307,7 +307,7 @@ Public Class MainForm
         ' TimerTime is in milliseconds, so 5000 is a five-second countdown.
         ReDim aryAllPresets(0)
         aryAllPresets(0).strTimerName = "Sample"
-        aryAllPresets(0).TimerTime = CType("5000", Double)
+        aryAllPresets(0).TimerTime = 5000
     End Function
 
     Private Sub SWTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SWTimer.Tick
@@ -324,7 +324,7 @@ Public Class MainForm
 
         myHrs = Fix(mySec / 3600)
         Minutes = Fix((mySec - (myHrs * 3600)) / 60)
-        mySec = CType(mySec - (myHrs * 3600) - (Minutes * 60), Single)
+        mySec = mySec - (myHrs * 3600) - (Minutes * 60)
         lblStopWatch.Text = Format(myHrs, "000") & ":" & Format(Minutes, "00") & ":" & Format(mySec, "00.0")
         Me.MyTitleBarUpdate()
         myUpdateNotifyIcon()
@@ -384,7 +384,7 @@ Public Class MainForm
             If tmpTimerData.strTimerName <> vbNullString Then
                 ReDim Preserve aryAllPresets(CType(iTotalRecords, Integer))
                 aryAllPresets(CType(iTotalRecords, Integer)) = tmpTimerData
-                iTotalRecords = CType(iTotalRecords + 1, Int64)
+                iTotalRecords = iTotalRecords + 1
             End If
         Loop
         FileClose(1)
@@ -431,8 +431,8 @@ Public Class MainForm
 
         ' The saved position and size replace the 200 x 151 set in MainForm_Load, because this
         ' runs after it.
-        Me.Location = New Point(CType((m_OptionsData.m_StartWindowPosLeft), Int32), CType((m_OptionsData.m_StartWindowPosTop), Int32))
-        Me.Size = New Size(CType((m_OptionsData.m_StartWindowWidth), Int32), CType((m_OptionsData.m_StartWindowHeight), Int32))
+        Me.Location = New Point(m_OptionsData.m_StartWindowPosLeft, m_OptionsData.m_StartWindowPosTop)
+        Me.Size = New Size(m_OptionsData.m_StartWindowWidth, m_OptionsData.m_StartWindowHeight)
 
         FileClose(1)
     End Sub
@@ -571,7 +571,7 @@ Public Class MainForm
     End Sub
 
     Private Sub menuAonT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuAonT.Click
-        myAonTSwitch(CType(menuAonT.Checked, Boolean))
+        myAonTSwitch(menuAonT.Checked)
     End Sub
 
     ''' <summary>
