@@ -374,7 +374,6 @@ Public Class MainForm
     ''' </summary>
     Function myLoadPresets()
         Dim iTotalRecords As Long = 0
-        Dim mytempLoop As Integer
         Dim tmpTimerData As myTimerData
         ' Every file routine here uses file number 1, so none of them may run while another has it
         ' open.
@@ -403,7 +402,6 @@ Public Class MainForm
     ''' </summary>
     Sub myLoadOptions()
         Dim tmpOptions As myOptionsData
-        Dim tmpLen As Long = 0
         If File.Exists(myOptionsFile) Then
             FileOpen(1, myOptionsFile, OpenMode.Random, OpenAccess.Read, OpenShare.LockRead, CInt(m_OptionsFileLength))
             Do While Not EOF(1)
