@@ -54,10 +54,8 @@ Public Class frmAddTimer
 
     Private Sub chkSavePreset_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSavePreset.CheckedChanged
         'Disable controls when checkbox is false
-        Dim ChkBoxON As Boolean = True
-        Dim ChkBoxOff As Boolean = False
         Select Case chkSavePreset.Checked
-            Case ChkBoxOff
+            Case False
                 Me.Label1.Enabled = False
                 Me.txtNewName.Enabled = False
                 Me.chkSound.Enabled = False
@@ -65,7 +63,7 @@ Public Class frmAddTimer
                 Me.btnBrowse.Enabled = False
                 Me.chkSound.Checked = False
                 Me.txtNewName.Text = "Save Unchecked"
-            Case ChkBoxON
+            Case True
                 Me.Label1.Enabled = True
                 Me.txtNewName.Enabled = True
                 ' Can only Save a custom sound in the registered version
@@ -79,14 +77,12 @@ Public Class frmAddTimer
 
     Private Sub chkSound_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSound.CheckedChanged
         'Disable controls when checkbox is false
-        Dim ChkBoxON As Boolean = True
-        Dim ChkBoxOff As Boolean = False
         Select Case chkSound.Checked
-            Case ChkBoxOff
+            Case False
                 Me.txtSoundName.Enabled = False
                 Me.btnBrowse.Enabled = False
                 Me.txtSoundName.Text = "Default Sound Used"
-            Case ChkBoxON
+            Case True
                 Me.txtSoundName.Enabled = True
                 Me.txtSoundName.Text = ""
                 Me.btnBrowse.Enabled = True
